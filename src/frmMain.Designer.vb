@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmMain
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     #Region "Windows Form Designer generated code "
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
@@ -656,4 +672,73 @@ Partial Class frmMain
 
     End Sub
     #End Region
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuName As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuQuit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents clickDelayTimer As System.Windows.Forms.Timer
+    Friend WithEvents cmdShowWebKeys As System.Windows.Forms.Button
+    Friend WithEvents cmdShowMediaKeys As System.Windows.Forms.Button
+    Friend WithEvents appPollingTimer As System.Windows.Forms.Timer
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ResetSettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuBonjour As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents iconImageList As System.Windows.Forms.ImageList
+    Private WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents txtPass As System.Windows.Forms.TextBox
+    Friend WithEvents txtPort As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents chkIPAll As System.Windows.Forms.CheckBox
+    Friend WithEvents cmbIP As System.Windows.Forms.ComboBox
+    Friend WithEvents lblName As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents lblIP As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents trackAccelerationAir As System.Windows.Forms.TrackBar
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents trackPointerSpeedAirY As System.Windows.Forms.TrackBar
+    Friend WithEvents trackPointerSpeedAirX As System.Windows.Forms.TrackBar
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents trackAccelerationTouch As System.Windows.Forms.TrackBar
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents trackPointerSpeedTouch As System.Windows.Forms.TrackBar
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents trackScrollXSpeed As System.Windows.Forms.TrackBar
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents trackScrollYSpeed As System.Windows.Forms.TrackBar
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents lblStatus As System.Windows.Forms.Label
+    Friend WithEvents btnDone As System.Windows.Forms.Button
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents keyGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdShowHotkeys As System.Windows.Forms.Button
+    Friend WithEvents cmdProgramSetup As System.Windows.Forms.Button
+    Friend WithEvents lblUrlHelp As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents lblVersion As System.Windows.Forms.Label
+    Friend WithEvents btnApply As System.Windows.Forms.Button
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents cmdSelectApplicationDir As System.Windows.Forms.Button
+    Friend WithEvents mnuNonUSKeyboard As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckForUpdatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents radioUseApplicationsFromDir As System.Windows.Forms.RadioButton
+    Friend WithEvents radioUsePinnedApplications As System.Windows.Forms.RadioButton
+    Friend WithEvents txtApplicationDir As System.Windows.Forms.TextBox
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents PresentationTimer As System.Windows.Forms.Timer
 End Class

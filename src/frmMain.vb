@@ -28,7 +28,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub postMouseEvent_PREV(ByVal flag As Long, ByVal x As Single, ByVal y As Single, Optional ByVal z As Single = 0, Optional ByVal keyModifiers As String = "")
+    Private Sub postMouseEvent(ByVal flag As Long, ByVal x As Single, ByVal y As Single, Optional ByVal z As Single = 0, Optional ByVal keyModifiers As String = "")
         Dim thisEventName As String
         If flag = MOUSEEVENTF_MOVE Then
             thisEventName = "Mouse Moving"
