@@ -1085,8 +1085,7 @@ bye:
     Private Function createPowerpointObject() As Object
 
         Try
-            Dim tp As Type = Type.GetTypeFromProgID("PowerPoint.Application")
-            Return Activator.CreateInstance(tp)
+            Return CreateObject("PowerPoint.Application")
 
         Catch ex As Exception
 

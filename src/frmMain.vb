@@ -84,9 +84,11 @@ Partial Public Class frmMain
         If inAir Then
             multX = speedAirMultX * baseSpeed
             multY = speedAirMultY * baseSpeed
+            accelerationMult = My.Settings.AirAcceleration
         Else
             multX = speedMult * baseSpeed
             multY = speedMult * baseSpeed
+            accelerationMult = My.Settings.TouchAcceleration
         End If
 
         If accelerationMult > 0 Then
@@ -212,7 +214,7 @@ Partial Public Class frmMain
     Public Function sendProgramScrollClick(ByVal keyChar As String) As Object
 
 
-        If My.Settings.EnableMiddleMouseButton Then
+        If My.Settings.EnableMiddleMouseButton And keyChar.ToLower = "b1" Then
             postMouseEvent(MOUSEEVENTF_MIDDLEDOWN)
             postMouseEvent(MOUSEEVENTF_MIDDLEUP)
             Return True
@@ -525,6 +527,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub checkAppActivity()
+        applicationManager.checkForegroundApplication()
     End Sub
 
     Private Sub pollFrontApp()
@@ -568,7 +571,7 @@ Partial Public Class frmMain
         Return Nothing
 
     End Function
-    Private Sub notifyAppChange(ByVal appName As String, ByVal appDescription As String, ByVal appPID As String, ByVal appPath As String)
+    Private Sub notifyAppChange(ByVal appName As String, ByVal appDescription As String, ByVal appPID As String, ByVal appPath As String) Handles applicationManager.applicationChanged
 
         debugPrint(appName)
 
@@ -905,5 +908,435 @@ Partial Public Class frmMain
         Return foundTethered
 
     End Function
+
+#Region "Server"
+
+    Private WithEvents server As New clsServer
+    Private WithEvents powerpointInterface As New clsPowerpointInterface
+
+    Private Sub startServer()
+        Dim address As IPAddress = IPAddress.Any
+        If Not My.Settings.ListenOnAny Then IPAddress.TryParse(My.Settings.IPAddress, address)
+        Try
+            server.start(If(address, IPAddress.Any), My.Settings.Port, My.Settings.EnableBonjour)
+        Catch ex As SocketException
+            updateStatus("Cannot listen on port " & My.Settings.Port, Color.Red)
+        End Try
+    End Sub
+
+    Public Sub sendDataToClient(ByVal data As String)
+        server.send(data)
+    End Sub
+
+    Public Function isConnected() As Boolean
+        Return server.isConnected()
+    End Function
+
+    Public Sub disconnectClient()
+        server.disconnect()
+    End Sub
+
+    ''' <summary>
+    ''' Runs on the server's reading thread: MOVE goes to processMove, everything else to
+    ''' processCommand.
+    ''' </summary>
+    Private Sub server_CommandReceived(ByVal command As String) Handles server.CommandReceived
+        Dim buff As String = command
+        If server.accepted AndAlso hasTag("MOVE", buff) Then
+            Dim fields() As String = getFields(buff)
+            processMove(Val(fields(0)), Val(fields(1)), 0, fields(2) = "AIR")
+        Else
+            processCommand(command)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The fields of a message after its tag, at least three; a missing one is Nothing.
+    ''' </summary>
+    Private Function getFields(ByVal buff As String) As String()
+        Dim fields() As String = Split(buff, EORChar)
+        If UBound(fields) < 2 Then ReDim Preserve fields(2)
+        Return fields
+    End Function
+
+    Private Sub myProcessCommand(ByVal command As String)
+        Dim buff As String = command
+        Dim fields() As String
+
+        If hasTag("CONNECT", buff) Then
+            connectClient(processQueryString(buff))
+            Exit Sub
+        End If
+        ' Before CONNECT succeeds no other command is acted on.
+        If Not server.accepted Then Exit Sub
+
+        If hasTag("CLICK", buff) Then
+            fields = getFields(buff)
+            clickMouse(fields(0), fields(1), fields(2))
+        ElseIf hasTag("SCROLL", buff) Then
+            fields = getFields(buff)
+            scrollScreen(Val(fields(0)), Val(fields(1)), fields(2))
+        ElseIf hasTag("ZOOM", buff) Then
+            zoomScreen(Val(buff))
+        ElseIf hasTag("KEY", buff) Then
+            fields = getFields(buff)
+            If Not checkSpecialKeys(fields(0), UCase(fields(1))) Then sendKey(-1, fields(0), fields(1))
+        ElseIf hasTag("WORD", buff) Then
+            sendWord(buff)
+        ElseIf hasTag("HOTKEY", buff) Then
+            sendHotkey(buff)
+        ElseIf hasTag("PROGRAMKEY", buff) Then
+            fields = getFields(buff)
+            If Not sendProgramKey(fields(0), fields(1), fields(2)) Then sendStandardKey(fields(0))
+        ElseIf hasTag("SWITCHMODE", buff) Then
+            switchToMode(buff)
+        ElseIf hasTag("WEBNAV", buff) Then
+            sendWebNavigation(buff = "NEXT")
+        ElseIf hasTag("PROGRAMLIST", buff) Then
+            sendProgramListOfType(buff)
+        ElseIf hasTag("WINDOWSKEY", buff) Then
+            sendWindowsKey()
+        ElseIf hasTag("DISCONNECT", buff) Then
+            disconnectClient()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The phone's CONNECT: a wrong password closes the connection; the right one (any, where no
+    ''' password is set) starts the session.
+    ''' </summary>
+    Private Sub connectClient(ByVal query As HashMap)
+        If My.Settings.Password <> "" And UrlDecode(CStr(query("password"))) <> My.Settings.Password Then
+            sendDataToClient("BADPASSWORD")
+            updateStatus("Wrong password", Color.Red)
+            disconnectClient()
+            Exit Sub
+        End If
+        server.accepted = True
+        sendDataToClient("CONNECTED")
+        updateStatus("Connected", Color.Green)
+        powerpointInterface.setDeviceID(Val(UrlDecode(CStr(query("device")))))
+        startApplicationPolling()
+        initHotkeys()
+    End Sub
+
+    Private Sub clickMouse(ByVal button As String, ByVal direction As String, ByVal modifiers As String)
+        Dim flag As Integer
+        Select Case UCase(button & " " & direction)
+            Case "LEFT DOWN" : flag = MOUSEEVENTF_LEFTDOWN
+            Case "LEFT UP" : flag = MOUSEEVENTF_LEFTUP
+            Case "RIGHT DOWN" : flag = MOUSEEVENTF_RIGHTDOWN
+            Case "RIGHT UP" : flag = MOUSEEVENTF_RIGHTUP
+            Case "MIDDLE DOWN" : flag = MOUSEEVENTF_MIDDLEDOWN
+            Case "MIDDLE UP" : flag = MOUSEEVENTF_MIDDLEUP
+            Case Else : Exit Sub
+        End Select
+        postMouseEvent(flag, modifiers)
+    End Sub
+
+    ''' <summary>
+    ''' dy > 0 is up and dx > 0 is right. With ALT or CTRL the screen zooms; a program with scroll
+    ''' mapping takes the distance as keys; else the wheel turns, scaled by the scroll speeds.
+    ''' </summary>
+    Private Sub scrollScreen(ByVal dx As Single, ByVal dy As Single, ByVal modifiers As String)
+        If applyModifersToScroll(UCase(modifiers), dy > 0) Then Exit Sub
+        scrollDistanceX = scrollDistanceX + Math.Abs(dx)
+        scrollDistanceY = scrollDistanceY + Math.Abs(dy)
+        If sendProgramScroll(dy > 0, dx > 0) Then Exit Sub
+        If dy <> 0 Then postMouseEvent(MOUSEEVENTF_WHEEL, 0, 0, dy * My.Settings.ScrollSpeedY, modifiers)
+        If dx <> 0 Then postMouseEvent(MOUSEEVENTF_HWHEEL, 0, 0, dx * My.Settings.ScrollSpeedX, modifiers)
+    End Sub
+
+    ''' <summary>
+    ''' The standard Windows key of a program key, for a program without its own mapping.
+    ''' </summary>
+    Private Sub sendStandardKey(ByVal keyString As String)
+        Dim keyCode As Integer
+        Select Case keyString
+            Case "PLAYPAUSE" : keyCode = &HB3
+            Case "TRACKNEXT" : keyCode = &HB0
+            Case "TRACKPREV" : keyCode = &HB1
+            Case "MEDIAPLUS" : keyCode = &HAF
+            Case "MEDIAMINUS" : keyCode = &HAE
+            Case "BROWSERHOME" : keyCode = &HAC
+            Case "BROWSERSEARCH" : keyCode = &HAA
+            Case "BROWSERBACK" : keyCode = &HA6
+            Case "BROWSERNEXT" : keyCode = &HA7
+            Case "BROWSERRELOAD" : keyCode = &HA8
+            Case "BROWSERSTOP" : keyCode = &HA9
+            Case "BROWSERBOOKMARKS" : keyCode = &HAB
+            Case Else : Exit Sub
+        End Select
+        sendKey(keyCode, "", "")
+    End Sub
+
+#End Region
+
+#Region "Presentation"
+
+    Private Function pollPresentationApp(ByVal appName As String, ByVal appDescription As String) As Boolean
+        If UCase(appName) <> "POWERPNT" Then
+            stopPresentationPolling()
+            Return False
+        End If
+        If Not pollingPresentationApp Then powerpointInterface.startPolling()
+        pollingPresentationApp = True
+        Return True
+    End Function
+
+    Private Sub stopPresentationPolling()
+        powerpointInterface.stopPolling()
+        pollingPresentationApp = False
+    End Sub
+
+    Private Sub sendPresentationKeyForCommand(ByVal key As String, ByVal param1 As String, ByVal param2 As String)
+        Select Case key
+            Case "PRESENTATIONSLIDELIST" : powerpointInterface.sendPowerpointSlideListing()
+            Case "PRESENTATIONSLIDEINFO" : powerpointInterface.sendPowerpointSlideInfo(Val(param1))
+            Case "PRESENTATIONSWITCHSLIDE" : powerpointInterface.switchToSlide(Val(param1))
+            Case "PRESENTATIONNEXT" : powerpointInterface.goNextPresentationSlide()
+            Case "PRESENTATIONPREV" : powerpointInterface.goPrevPresentationSlide()
+        End Select
+    End Sub
+
+    Private Sub powerpointInterface_SendData(ByVal command As String) Handles powerpointInterface.SendData
+        sendDataToClient(command)
+    End Sub
+
+    Private Sub powerpointInterface_sendFileToClient(ByVal byteData() As Byte, ByVal filename As String) Handles powerpointInterface.sendFileToClient
+        server.send("FILE" & EORChar & filename & EORChar & byteData.Length, byteData)
+    End Sub
+
+    Private Sub powerpointInterface_SendKey(ByVal keyString As String, ByVal flags As String) Handles powerpointInterface.SendKey
+        sendKey(-1, keyString, flags)
+    End Sub
+
+#End Region
+
+#Region "Notifications and clipboard"
+
+    Private WithEvents clipboardTimer As New System.Windows.Forms.Timer With {.Interval = 500}
+    Private lastClipboardText As String
+    Private trayIcon As Icon
+
+    Private Sub showApplicationNotification(ByVal title As String, ByVal text As String, ByVal icon As Icon)
+        If trayIcon Is Nothing Then trayIcon = NotifyIcon1.Icon
+        NotifyIcon1.Icon = icon
+        NotifyIcon1.BalloonTipTitle = title
+        NotifyIcon1.BalloonTipText = text
+        NotifyIcon1.ShowBalloonTip(4000)
+    End Sub
+
+    Private Sub hideApplicationNotification()
+        If trayIcon Is Nothing Then Exit Sub
+        ' Hiding the tray icon for a moment takes its balloon away.
+        NotifyIcon1.Visible = False
+        NotifyIcon1.Icon = trayIcon
+        NotifyIcon1.BalloonTipText = ""
+        NotifyIcon1.Visible = True
+        trayIcon = Nothing
+    End Sub
+
+    Private Sub startClipboardMonitoring()
+        lastClipboardText = Clipboard.GetText()
+        clipboardTimer.Enabled = True
+    End Sub
+
+    Private Sub stopClipboardMonitoring()
+        clipboardTimer.Enabled = False
+    End Sub
+
+    Private Sub clipboardTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles clipboardTimer.Tick
+        Dim text As String
+        Try
+            text = Clipboard.GetText()
+        Catch ex As ExternalException
+            ' Another program holds the clipboard; look again at the next tick.
+            Exit Sub
+        End Try
+        If text <> lastClipboardText And text <> "" Then sendDataToClient("CLIPBOARD" & EORChar & text)
+        lastClipboardText = text
+    End Sub
+
+#End Region
+
+#Region "Settings window"
+
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        applicationManager = New clsProcessMonitor
+        lblName.Text = Environment.MachineName
+        lblVersion.Text = My.Application.Info.Version.ToString
+        For Each address As IPAddress In Dns.GetHostEntry(Dns.GetHostName()).AddressList
+            If address.AddressFamily = AddressFamily.InterNetwork Then cmbIP.Items.Add(address.ToString)
+        Next
+        showSettings()
+        usePointerSettings()
+        updateStatus("Idle", Color.Red)
+        startServer()
+    End Sub
+
+    ''' <summary>
+    ''' lblStatus shows text in that colour; two seconds after the last such action
+    ''' mainApplicationPollingTimer puts Connected or Idle back.
+    ''' </summary>
+    Private Sub updateStatus(ByVal text As String, ByVal statusColor As Color)
+        lblStatus.Text = text
+        lblStatus.ForeColor = statusColor
+        lastAction = Now.TimeOfDay
+    End Sub
+
+    Private Sub showSettings()
+        txtPass.Text = My.Settings.Password
+        txtPort.Text = My.Settings.Port
+        chkIPAll.Checked = My.Settings.ListenOnAny
+        cmbIP.Enabled = Not chkIPAll.Checked
+        cmbIP.SelectedItem = My.Settings.IPAddress
+        If cmbIP.SelectedIndex < 0 And cmbIP.Items.Count > 0 Then cmbIP.SelectedIndex = 0
+        trackPointerSpeedAirX.Value = My.Settings.AirSpeedX
+        trackPointerSpeedAirY.Value = My.Settings.AirSpeedY
+        trackAccelerationAir.Value = My.Settings.AirAcceleration
+        trackPointerSpeedTouch.Value = My.Settings.TouchSpeed
+        trackAccelerationTouch.Value = My.Settings.TouchAcceleration
+        trackScrollXSpeed.Value = My.Settings.ScrollSpeedX
+        trackScrollYSpeed.Value = My.Settings.ScrollSpeedY
+        radioUsePinnedApplications.Checked = My.Settings.UsePinnedApplications
+        radioUseApplicationsFromDir.Checked = Not My.Settings.UsePinnedApplications
+        txtApplicationDir.Text = My.Settings.ApplicationDir
+        mnuBonjour.Checked = My.Settings.EnableBonjour
+        mnuNonUSKeyboard.Checked = My.Settings.NonUSKeyboard
+    End Sub
+
+    Private Sub usePointerSettings()
+        speedMult = My.Settings.TouchSpeed
+        speedAirMultX = My.Settings.AirSpeedX
+        speedAirMultY = My.Settings.AirSpeedY
+    End Sub
+
+    ''' <summary>
+    ''' Keeps every value of the window in My.Settings and puts it to work; the server restarts
+    ''' when the port, the address or the password changed.
+    ''' </summary>
+    Private Sub applySettings()
+        Dim restartServer As Boolean = Val(txtPort.Text) <> My.Settings.Port Or chkIPAll.Checked <> My.Settings.ListenOnAny _
+            Or cmbIP.Text <> My.Settings.IPAddress Or txtPass.Text <> My.Settings.Password
+        My.Settings.Password = txtPass.Text
+        My.Settings.Port = Val(txtPort.Text)
+        My.Settings.ListenOnAny = chkIPAll.Checked
+        My.Settings.IPAddress = cmbIP.Text
+        My.Settings.AirSpeedX = trackPointerSpeedAirX.Value
+        My.Settings.AirSpeedY = trackPointerSpeedAirY.Value
+        My.Settings.AirAcceleration = trackAccelerationAir.Value
+        My.Settings.TouchSpeed = trackPointerSpeedTouch.Value
+        My.Settings.TouchAcceleration = trackAccelerationTouch.Value
+        My.Settings.ScrollSpeedX = trackScrollXSpeed.Value
+        My.Settings.ScrollSpeedY = trackScrollYSpeed.Value
+        My.Settings.UsePinnedApplications = radioUsePinnedApplications.Checked
+        My.Settings.ApplicationDir = txtApplicationDir.Text
+        My.Settings.Save()
+        usePointerSettings()
+        If restartServer Then startServer()
+    End Sub
+
+    Private Sub btnApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApply.Click
+        applySettings()
+    End Sub
+
+    Private Sub btnDone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDone.Click
+        applySettings()
+        Hide()
+    End Sub
+
+    Private Sub chkIPAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkIPAll.CheckedChanged
+        cmbIP.Enabled = Not chkIPAll.Checked
+    End Sub
+
+    Private Sub cmdSelectApplicationDir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSelectApplicationDir.Click
+        If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then txtApplicationDir.Text = FolderBrowserDialog1.SelectedPath
+    End Sub
+
+    Private Sub restoreWindow(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuName.Click, NotifyIcon1.MouseDoubleClick
+        Show()
+        WindowState = FormWindowState.Normal
+        Activate()
+    End Sub
+
+    Private Sub exitProgram(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuQuit.Click, ExitToolStripMenuItem.Click
+        server.stopServer()
+        NotifyIcon1.Visible = False
+        Application.Exit()
+    End Sub
+
+    Private Sub ResetSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetSettingsToolStripMenuItem.Click
+        If MsgBox("Reset all settings to their defaults?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) <> MsgBoxResult.Yes Then Exit Sub
+        My.Settings.Reset()
+        saveSettingsForKey("FunctionKeys", New HashMap)
+        saveSettingsForKey("ProgramKeys", New HashMap)
+        saveSettingsForKey("ProgramKeysManaged", New HashMap)
+        showSettings()
+        usePointerSettings()
+        startServer()
+    End Sub
+
+    Private Sub mnuBonjour_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBonjour.Click
+        mnuBonjour.Checked = Not mnuBonjour.Checked
+        My.Settings.EnableBonjour = mnuBonjour.Checked
+        My.Settings.Save()
+        server.setBonjour(mnuBonjour.Checked)
+    End Sub
+
+    Private Sub mnuNonUSKeyboard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNonUSKeyboard.Click
+        My.Settings.NonUSKeyboard = mnuNonUSKeyboard.Checked
+        My.Settings.Save()
+    End Sub
+
+    Private Sub openWebPage(ByVal url As String)
+        Try
+            Process.Start(url)
+        Catch ex As System.ComponentModel.Win32Exception
+            MsgBox("Cannot open " & url)
+        End Try
+    End Sub
+
+    Private Sub lblUrlHelp_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblUrlHelp.LinkClicked
+        openWebPage(My.Settings.HelpURL)
+    End Sub
+
+    Private Sub CheckForUpdatesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckForUpdatesToolStripMenuItem.Click
+        openWebPage(My.Settings.UpdateURL)
+    End Sub
+
+    Private Sub tabletCleanup()
+        For Each openForm As Form In New ArrayList(Application.OpenForms)
+            If TypeOf openForm Is frmTabletWorkspace Or TypeOf openForm Is frmPointer Then openForm.Close()
+        Next
+    End Sub
+
+#End Region
+
+#Region "Key Setup"
+
+    Private Sub cmdShowHotkeys_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdShowHotkeys.Click
+        frmHotKeys.ShowDialog()
+        frmHotKeys.Close()
+    End Sub
+
+    Private Sub cmdProgramSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdProgramSetup.Click
+        cmdShowMediaKeys.Visible = True
+        cmdShowWebKeys.Visible = True
+    End Sub
+
+    Private Sub cmdShowMediaKeys_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdShowMediaKeys.Click
+        frmMediaKeys.editProgramKey(If(currentMediaApp, ""))
+        frmMediaKeys.ShowDialog()
+        frmMediaKeys.Close()
+    End Sub
+
+    Private Sub cmdShowWebKeys_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdShowWebKeys.Click
+        frmWebKeys.editProgramKey(If(currentWebApp, ""))
+        frmWebKeys.ShowDialog()
+        frmWebKeys.Close()
+    End Sub
+
+#End Region
 
 End Class
