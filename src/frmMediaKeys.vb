@@ -139,6 +139,11 @@ Public Class frmMediaKeys
             fraOptions.Text = currentDescription + " Setup"
         End If
 
+        ' The program the dialog opens on is shown selected.
+        supressEvents = True
+        listPrograms.SelectedIndex = indexOfName(programProcessNames, currentTitle)
+        supressEvents = False
+
         ' The dialog always opens on the first tab.
         TabControl1.SelectedTab = TabControl1.TabPages(0)
     End Sub
@@ -315,7 +320,22 @@ Public Class frmMediaKeys
         keySettingsClass.setHotKeys(txtCustom8)
     End Sub
 
+    ''' <summary>
+    ''' Makes the program selected in listPrograms the current one and shows its keys; with no
+    ''' selection there is no current program.
+    ''' </summary>
     Private Sub loadKeysForSelectedItem()
+        clearAll()
+        currentTitle = ""
+        If listPrograms.SelectedIndex < 0 Then Exit Sub
+        currentTitle = programProcessNames(listPrograms.SelectedIndex + 1)
+        Dim currentSettings As HashMap = mySettings(currentTitle)
+        keySettingsClass.setCurrentKeySettings(currentSettings)
+        keySettingsClass.getSettingsForFields()
+        chkScrollMapping.Checked = currentSettings("SCROLLMAPPING")
+        currentPath = currentSettings("PATH")
+        currentDescription = currentSettings("DESCRIPTION")
+        fraOptions.Text = currentDescription + " Setup"
     End Sub
 
     Private Sub assignSettingToField(ByVal txtBox As TextBox, ByVal thisSetting As HashMap, ByVal key As String)
@@ -333,6 +353,7 @@ Public Class frmMediaKeys
 
     Private Sub clearAll()
         keySettingsClass.clearAll()
+        keySettingsClass.setCurrentKeySettings(New HashMap)
 
         chkScrollMapping.Checked = False
 
@@ -369,6 +390,7 @@ Public Class frmMediaKeys
 
         supressEvents = True
         programProcessNames.Add(currentTitle)
+        listPrograms.SelectedIndex = listPrograms.Items.Add(currentDescription)
         supressEvents = False
 
         ' A newly added program starts with every field empty and scroll mapping off.
@@ -410,8 +432,11 @@ Public Class frmMediaKeys
     End Sub
 
     Private Sub listPrograms_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listPrograms.SelectedIndexChanged
+        updateActionButtonStatus()
+        If supressEvents Then Exit Sub
 
-
+        saveKeysForSelectedItem()
+        loadKeysForSelectedItem()
     End Sub
 
     ''' <summary>

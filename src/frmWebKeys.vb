@@ -94,6 +94,10 @@ Public Class frmWebKeys
             End If
             fraMain.Text = currentDescription & " Setup"
         End If
+        ' The program the dialog opens on is shown selected.
+        supressEvents = True
+        cmbPrograms.SelectedIndex = indexOfName(programProcessNames, currentTitle)
+        supressEvents = False
     End Sub
     ''' <summary>
     ''' Cancel closes without calling saveSettingsForKey.
@@ -152,12 +156,27 @@ Public Class frmWebKeys
         ' only through OK.
         SettingsMod.saveSettingsForKey("ProgramKeys", mySettings)
     End Sub
+    ''' <summary>
+    ''' Makes the program selected in cmbPrograms the current one and shows its keys; with no
+    ''' selection there is no current program.
+    ''' </summary>
     Private Sub loadKeysForSelectedItem()
+        clearAll()
+        currentTitle = ""
+        If cmbPrograms.SelectedIndex < 0 Then Exit Sub
+        currentTitle = programProcessNames.Item(cmbPrograms.SelectedIndex + 1)
+        Dim iMap As HashMap = mySettings(currentTitle)
+        keySettingsClass.setCurrentKeySettings(iMap)
+        keySettingsClass.getSettingsForFields()
+        currentPath = iMap("PATH")
+        currentDescription = iMap("DESCRIPTION")
+        fraMain.Text = currentDescription & " Setup"
     End Sub
 
     Private Sub clearAll()
 
         keySettingsClass.clearAll()
+        keySettingsClass.setCurrentKeySettings(New HashMap)
     End Sub
 
     Private Sub cmdKeys1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdKeys1.Click
