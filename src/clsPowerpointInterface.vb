@@ -907,16 +907,19 @@ bye:
         Dim sb As StringBuilder = New StringBuilder()
 
         Dim index2 As Integer
-        ' Requires the index tables from buildIndexTable. Entries are separated by EOGChar, and
-        ' each holds the table value and caption separated by EOUChar.
-        For index2 = 1 To Me.slideIndexHash.Count
-            index = slideIndexHash(index2)
-            note = slideInfoHash(index2)
-            If sb.Length > 0 Then
-                sb.Append(Globals.EOGChar)
-            End If
+        ' Requires the index tables from buildIndexTable, which hold the visible slides under their
+        ' real index. Entries are separated by EOGChar, and each holds the table value and caption
+        ' separated by EOUChar.
+        For index2 = 1 To totalSlides
+            If slideIndexHash.ContainsKey(index2) Then
+                index = slideIndexHash(index2)
+                note = slideInfoHash(index2)
+                If sb.Length > 0 Then
+                    sb.Append(Globals.EOGChar)
+                End If
 
-            sb.Append(index & Globals.EOUChar & note)
+                sb.Append(index & Globals.EOUChar & note)
+            End If
 
         Next
 
