@@ -118,7 +118,9 @@ Module InputMod
                 Case "MAXIMIZE"
                     ShowWindow(GetForegroundWindow(), SW_MAXIMIZE)
                 Case Else
-                    sendKey(-1, key, modifiers)
+                    ' A letter names its key, as in "Control+P": the shift state comes from the
+                    ' modifiers alone.
+                    sendKey(-1, If(Len(key) = 1, LCase(key), key), modifiers)
             End Select
         Next
     End Sub
