@@ -1262,6 +1262,8 @@ Partial Public Class frmMain
 
     Private Sub exitProgram(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuQuit.Click, ExitToolStripMenuItem.Click
         server.stopServer()
+        ' The presentation poller is not a background thread: the program ends once it stops.
+        stopPresentationPolling()
         NotifyIcon1.Visible = False
         Application.Exit()
     End Sub
