@@ -87,13 +87,13 @@ Public Class frmNewHotkey
 
         If validEntry Then
             Me.canceled = False
-            Me.Hide()
+            Me.DialogResult = DialogResult.OK
         End If
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         Me.canceled = True
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub saveHotKey()
