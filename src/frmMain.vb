@@ -1218,7 +1218,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub applySettings()
         Dim restartServer As Boolean = Val(txtPort.Text) <> My.Settings.Port Or chkIPAll.Checked <> My.Settings.ListenOnAny _
-            Or cmbIP.Text <> My.Settings.IPAddress Or txtPass.Text <> My.Settings.Password
+            Or (Not chkIPAll.Checked And cmbIP.Text <> My.Settings.IPAddress) Or txtPass.Text <> My.Settings.Password
         My.Settings.Password = txtPass.Text
         My.Settings.Port = Val(txtPort.Text)
         My.Settings.ListenOnAny = chkIPAll.Checked

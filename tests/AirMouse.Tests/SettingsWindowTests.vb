@@ -43,6 +43,24 @@ Public Class SettingsWindowTests
     End Sub
 
     <Fact>
+    Public Sub applyRestartsTheServerOnlyForPortAddressOrPassword()
+        Using host As New ProgramHost, phone As Phone = host.connectPhone()
+            host.onUI(Sub()
+                          host.form.trackScrollXSpeed.Value = 7
+                          host.form.btnApply.PerformClick()
+                      End Sub)
+            Assert.Equal("1", phone.waitFor("1")(0))
+            Assert.True(host.onUI(Function() host.form.isConnected()))
+
+            host.onUI(Sub()
+                          host.form.txtPass.Text = "new"
+                          host.form.btnApply.PerformClick()
+                      End Sub)
+            Assert.Throws(Of IOException)(Sub() phone.waitFor("never"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub listenOnAnyDisablesTheAddressChoice()
         Using host As New ProgramHost
             Assert.Equal({False, True, False},
