@@ -124,7 +124,9 @@ Public Class SlideShowView
         End Get
     End Property
 
+    ' Like PowerPoint, an index outside the presentation is an error.
     Public Sub GotoSlide(ByVal index As Integer)
+        If index < 1 Or index > presentation.Slides.Count Then Throw New COMException("Slide index out of range")
         PowerPointApplication.currentSlide = index
     End Sub
 

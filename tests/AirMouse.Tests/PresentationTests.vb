@@ -62,8 +62,9 @@ Public Class PresentationTests
     End Sub
 
     <Fact>
-    Public Sub nextPreviousAndSwitchMoveTheShow()
+    Public Sub nextPreviousAndSwitchMoveTheShowAndASlidePastTheEndLeavesIt()
         Using host As New ProgramHost, phone As Phone = connectToRunningShow(host)
+            phone.send("PROGRAMKEY", "PRESENTATIONSWITCHSLIDE", "9")
             phone.send("PROGRAMKEY", "PRESENTATIONNEXT")
             Assert.Equal({"PRESENTATIONSWITCHSLIDE", "2", "2"}, phone.waitFor("PRESENTATIONSWITCHSLIDE"))
             phone.send("PROGRAMKEY", "PRESENTATIONPREV")
