@@ -21,11 +21,13 @@ Public Class clsServer
 
     ''' <summary>
     ''' Listens on address and port, in place of any earlier listener; with useBonjour the server
-    ''' is registered with the Bonjour service.
+    ''' is registered with the Bonjour service. A port outside 1-65535 throws ArgumentOutOfRangeException.
     ''' </summary>
     Public Sub start(ByVal address As IPAddress, ByVal port As Integer, ByVal useBonjour As Boolean)
         stopServer()
         listeningPort = port
+        ' Port 0 would listen on a port of the system's choosing, which no phone could find.
+        If port < 1 Or port > 65535 Then Throw New ArgumentOutOfRangeException("port")
         listener = New TcpListener(address, port)
         listener.Start()
         Dim acceptThread As New Thread(AddressOf acceptClients)

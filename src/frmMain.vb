@@ -919,7 +919,7 @@ Partial Public Class frmMain
         If Not My.Settings.ListenOnAny Then IPAddress.TryParse(My.Settings.IPAddress, address)
         Try
             server.start(If(address, IPAddress.Any), My.Settings.Port, My.Settings.EnableBonjour)
-        Catch ex As SocketException
+        Catch ex As Exception When TypeOf ex Is SocketException Or TypeOf ex Is ArgumentOutOfRangeException
             updateStatus("Cannot listen on port " & My.Settings.Port, Color.Red)
         End Try
     End Sub

@@ -61,6 +61,27 @@ Public Class SettingsWindowTests
     End Sub
 
     <Fact>
+    Public Sub portOutsideTheRangeIsReportedAndACorrectedOneListensAgain()
+        Using host As New ProgramHost
+            For Each wrongPort As String In {"99999", ""}
+                host.onUI(Sub()
+                              host.form.txtPort.Text = wrongPort
+                              host.form.btnApply.PerformClick()
+                          End Sub)
+                Assert.Equal("Cannot listen on port " & Val(wrongPort), host.status())
+            Next
+            Dim port As Integer = freePort()
+            host.onUI(Sub()
+                          host.form.txtPort.Text = CStr(port)
+                          host.form.btnApply.PerformClick()
+                      End Sub)
+            Using phone As Phone = host.connectPhone()
+                Assert.Equal(port, settings.Port)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub listenOnAnyDisablesTheAddressChoice()
         Using host As New ProgramHost
             Assert.Equal({False, True, False},
