@@ -431,7 +431,7 @@ Partial Public Class frmMain
                 'Alt + Ctrl = Press Release (press down on mobile)
                 If didPauseAsInterrupt Then
                     If pausedMedia <> "" Then
-                        MediaController.playMedia(currentApp)
+                        MediaController.playMedia(pausedMedia)
                         notificationTitle = "Call Ended"
                         notificationText = "Resuming Playback"
                     End If

@@ -77,11 +77,12 @@ Public Class ProgramTrackingTests
                 phone.send("KEY", "VOLMUTE", "ALT")
                 Assert.True(waitUntil(Function() iTunes.PlayerState = 0))
                 Assert.Equal("Pausing Media", host.onUI(Function() trayIcon.BalloonTipText))
+                ' Another program is in front when the call ends: the paused player resumes.
+                makeForeground(Process.GetCurrentProcess().Id)
                 phone.send("KEY", "VOLMUTE", "ALT+CTRL")
                 Assert.True(waitUntil(Function() iTunes.PlayerState = 1))
                 Assert.Equal("Resuming Playback", host.onUI(Function() trayIcon.BalloonTipText))
 
-                makeForeground(Process.GetCurrentProcess().Id)
                 phone.send("KEY", "VOLMUTE", "ALT")
                 ' WM_APPCOMMAND with APPCOMMAND_VOLUME_MUTE, to and from the settings window.
                 Assert.Matches("^SendMessage (\d+) 793 \1 524288$", waitForCalls(1, "SendMessage").Single())
