@@ -1154,7 +1154,8 @@ Partial Public Class frmMain
             ' Another program holds the clipboard; look again at the next tick.
             Exit Sub
         End Try
-        If text <> lastClipboardText And text <> "" Then sendDataToClient("CLIPBOARD" & EORChar & text)
+        ' Only to an accepted phone, URL-encoded so that a text with line breaks stays one message.
+        If text <> lastClipboardText And text <> "" And isConnected() Then sendDataToClient("CLIPBOARD" & EORChar & UrlEncode(text))
         lastClipboardText = text
     End Sub
 

@@ -94,10 +94,32 @@ Public Class ProgramTrackingTests
     End Sub
 
     <Fact>
-    Public Sub clipboardChangeReachesThePhone()
+    Public Sub clipboardTextReachesThePhoneAsOneMessage()
+        Dim text As String = "Dear Ann," & vbNewLine & "see you at 5"
         Using host As New ProgramHost, phone As Phone = host.connectPhone()
-            host.onUI(Sub() Clipboard.SetText("copied on the PC"))
-            Assert.Equal({"CLIPBOARD", "copied on the PC"}, phone.waitFor("CLIPBOARD"))
+            host.onUI(Sub() Clipboard.SetText(text))
+            Dim message() As String = phone.waitFor("CLIPBOARD")
+            Assert.Equal(text, Web.HttpUtility.UrlDecode(message(1)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub clipboardTextReachesNoConnectionBeforeItsConnect()
+        Using host As New ProgramHost, phone As Phone = host.connectPhone()
+            ' Just after a heartbeat, so that the clipboard poll looks before the next one stops it.
+            phone.waitFor("1")
+            phone.send("DISCONNECT")
+            Assert.True(waitUntil(Function() Not host.onUI(Function() host.form.isConnected())))
+            Using newcomer As New Phone(settings.Port)
+                host.onUI(Sub() Clipboard.SetText("copied after the phone left"))
+                Thread.Sleep(1500)
+                newcomer.sendLine("CONNECT;?password=&name=phone&device=1")
+                Dim line As String = newcomer.readLine()
+                While line <> "CONNECTED"
+                    Assert.DoesNotContain("CLIPBOARD", line)
+                    line = newcomer.readLine()
+                End While
+            End Using
         End Using
     End Sub
 End Class
