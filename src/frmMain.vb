@@ -147,6 +147,10 @@ Partial Public Class frmMain
     Private supressNextNotification As Boolean
     Private didPauseAsInterrupt As Boolean
     Private pausedMedia As String
+    ' The last program other than this one that came to the front; Program Setup opens on it.
+    Private lastAppName As String
+    Private lastAppDescription As String
+    Private lastAppPath As String
 
 
     Public Sub sendHotkey(Optional ByVal keyChar As String = "")
@@ -574,6 +578,12 @@ Partial Public Class frmMain
     Private Sub notifyAppChange(ByVal appName As String, ByVal appDescription As String, ByVal appPID As String, ByVal appPath As String) Handles applicationManager.applicationChanged
 
         debugPrint(appName)
+
+        If Val(appPID) <> Process.GetCurrentProcess().Id Then
+            lastAppName = appName
+            lastAppDescription = appDescription
+            lastAppPath = appPath
+        End If
 
         'Custom media keys of the app are appended to this app change notification
 
@@ -1329,13 +1339,21 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmdShowMediaKeys_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdShowMediaKeys.Click
-        frmMediaKeys.editProgramKey(If(currentMediaApp, ""))
+        If lastAppName <> "" Then
+            frmMediaKeys.newProgramKey(lastAppName, lastAppDescription, lastAppPath)
+        Else
+            frmMediaKeys.editProgramKey(If(currentMediaApp, ""))
+        End If
         frmMediaKeys.ShowDialog()
         frmMediaKeys.Close()
     End Sub
 
     Private Sub cmdShowWebKeys_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdShowWebKeys.Click
-        frmWebKeys.editProgramKey(If(currentWebApp, ""))
+        If lastAppName <> "" Then
+            frmWebKeys.newProgramKey(lastAppName, lastAppDescription, lastAppPath)
+        Else
+            frmWebKeys.editProgramKey(If(currentWebApp, ""))
+        End If
         frmWebKeys.ShowDialog()
         frmWebKeys.Close()
     End Sub

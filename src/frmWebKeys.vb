@@ -74,9 +74,9 @@ Public Class frmWebKeys
         fieldMapping.setValue("BROWSERLOCATION", txtKey10)
 
         keySettingsClass.setFieldMapping(fieldMapping)
-        ' Fields are cleared before loading, so keys from an earlier setting never show for a
-        ' title without stored keys.
-        keySettingsClass.clearAll()
+        ' Fields are cleared and the key map emptied before loading, so keys from an earlier
+        ' setting never show for a title without stored keys, and with no title the keys still work.
+        clearAll()
         ' newProgramKey or editProgramKey must run before the form loads. With currentTitle still
         ' Nothing, reading Length throws.
         If currentTitle.Length > 0 Then

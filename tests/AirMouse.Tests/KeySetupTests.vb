@@ -73,12 +73,7 @@ Public Class KeySetupTests
             chooseFile(host, media.OpenFileDialog1, newPlayer)
             Assert.True(waitUntil(Function() host.onUI(Function() media.listPrograms.Items.Count) = 2))
             Assert.Equal("AirMouse.Stubs", host.onUI(Function() media.listPrograms.SelectedItem))
-            Dim editor As frmNewHotkey = openDialog(Of frmNewHotkey)(host, media.cmdKeys1)
-            host.onUI(Sub()
-                          editor.radioKeyboard.Checked = True
-                          editor.cmbKeys.Text = "Enter"
-                          editor.cmdOK.PerformClick()
-                      End Sub)
+            chooseEnter(host, media.cmdKeys1)
             Assert.True(waitUntil(Function() host.onUI(Function() media.txtPlayHotkey.Text) = "Enter"))
             closeDialog(host, media.cmdDone)
 
@@ -90,6 +85,56 @@ Public Class KeySetupTests
             host.onUI(Sub() reopened.listPrograms.SelectedItem = "AirMouse.Stubs")
             Assert.Equal("Enter", host.onUI(Function() reopened.txtPlayHotkey.Text))
             closeDialog(host, reopened.cmdCancel)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Presses Enter in the New Action dialog that the key button opens.
+    ''' </summary>
+    Private Shared Sub chooseEnter(ByVal host As ProgramHost, ByVal keyButton As Button)
+        Dim editor As frmNewHotkey = openDialog(Of frmNewHotkey)(host, keyButton)
+        host.onUI(Sub()
+                      editor.radioKeyboard.Checked = True
+                      editor.cmbKeys.Text = "Enter"
+                      editor.cmdOK.PerformClick()
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub programLastInFrontIsSetUpAsMediaAndPlayedByThePhone()
+        Dim player As Process = startForegroundProcess("vlc")
+        Try
+            Using host As New ProgramHost, phone As Phone = host.connectPhone()
+                Assert.Equal({"OTHER", "vlc"}, phone.waitFor("SWITCHMODE").Skip(1).Take(2))
+                ' The settings window comes to the front to set the program up.
+                makeForeground(Process.GetCurrentProcess().Id)
+                Assert.NotEqual("vlc", phone.waitFor("SWITCHMODE")(3))
+                host.onUI(Sub() host.form.cmdProgramSetup.PerformClick())
+                Dim media As frmMediaKeys = openDialog(Of frmMediaKeys)(host, host.form.cmdShowMediaKeys)
+                chooseEnter(host, media.cmdKeys1)
+                Assert.True(waitUntil(Function() host.onUI(Function() media.txtPlayHotkey.Text) = "Enter"))
+                closeDialog(host, media.cmdDone)
+
+                makeForeground(player.Id)
+                Assert.Equal({"MEDIA", "vlc"}, phone.waitFor("SWITCHMODE").Skip(1).Take(2))
+                clearUser32Log()
+                phone.send("PROGRAMKEY", "PLAYPAUSE")
+                Assert.Equal({"keybd_event 13 0 0", "keybd_event 13 0 2"}, waitForCalls(2, "keybd_event"))
+            End Using
+        Finally
+            player.Kill()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub webDialogWithNoProgramTakesKeysAndStoresNothing()
+        Using host As New ProgramHost
+            host.onUI(Sub() host.form.cmdProgramSetup.PerformClick())
+            Dim web As frmWebKeys = openDialog(Of frmWebKeys)(host, host.form.cmdShowWebKeys)
+            chooseEnter(host, web.cmdKeys1)
+            Assert.True(waitUntil(Function() host.onUI(Function() web.txtKey1.Text) = "Enter"))
+            closeDialog(host, web.cmdDone)
+            Assert.Empty(SettingsMod.getSettingsForKey("ProgramKeys"))
         End Using
     End Sub
 

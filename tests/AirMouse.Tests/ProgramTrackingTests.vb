@@ -20,10 +20,6 @@ Public Class ProgramTrackingTests
         SettingsMod.saveSettingsForKey("ProgramKeys", programs)
     End Sub
 
-    Private Shared Sub makeForeground(ByVal processId As Integer)
-        File.WriteAllText(Environment.GetEnvironmentVariable("USER32_FOREGROUND"), CStr(processId))
-    End Sub
-
     <Fact>
     Public Sub foregroundChangeReachesThePhoneAndSwitchModeBringsTheProgramBack()
         Dim player As Process = startForegroundProcess("mediaplayer")

@@ -87,6 +87,10 @@ Friend Module TestSupport
         Return started
     End Function
 
+    Friend Sub makeForeground(ByVal processId As Integer)
+        File.WriteAllText(Environment.GetEnvironmentVariable("USER32_FOREGROUND"), CStr(processId))
+    End Sub
+
     ''' <summary>
     ''' Clicks the button that closes a modal dialog, and waits until the settings window takes
     ''' input again.
