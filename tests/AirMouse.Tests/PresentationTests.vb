@@ -7,9 +7,7 @@ Public Class PresentationTests
     Private ReadOnly US As String = AirMouse.Globals.EOUChar
 
     Public Sub New()
-        Dim presentation As String = Path.GetTempFileName()
-        File.WriteAllLines(presentation, {"Welcome" & vbTab & "Say hello", "Backup" & vbTab & "Only if asked" & vbTab & "hidden", "Summary" & vbTab & "Wrap up"})
-        Environment.SetEnvironmentVariable("POWERPOINT_PRESENTATION", presentation)
+        File.WriteAllLines(Environment.GetEnvironmentVariable("POWERPOINT_PRESENTATION"), {"Welcome" & vbTab & "Say hello", "Backup" & vbTab & "Only if asked" & vbTab & "hidden", "Summary" & vbTab & "Wrap up"})
         endShow()
         powerpoint = startForegroundProcess("POWERPNT")
     End Sub

@@ -15,8 +15,10 @@ Friend Module TestSupport
     End Property
 
     ''' <summary>
-    ''' Default settings, no stored keys, and fresh files for the user32 stand-in.
+    ''' Default settings, no stored keys, and emptied files for the user32 stand-in.
     ''' </summary>
+    Private standInFilesNamed As Boolean
+
     Friend Sub resetProgramState()
         ' Mono resets only settings already read, so one is read first.
         settings.Password.ToString()
@@ -24,8 +26,17 @@ Friend Module TestSupport
         For Each key As String In {"FunctionKeys", "ProgramKeys", "ProgramKeysManaged"}
             SettingsMod.saveSettingsForKey(key, New HashMap)
         Next
-        Environment.SetEnvironmentVariable("USER32_LOG", Path.GetTempFileName())
-        Environment.SetEnvironmentVariable("USER32_FOREGROUND", Nothing)
+        If Not standInFilesNamed Then
+            ' Named once, before the program's threads run: glibc's setenv is not safe while another
+            ' thread (the user32 stand-in) reads the environment.
+            For Each name As String In {"USER32_LOG", "USER32_FOREGROUND", "POWERPOINT_PRESENTATION"}
+                Environment.SetEnvironmentVariable(name, Path.GetTempFileName())
+            Next
+            standInFilesNamed = True
+        End If
+        clearUser32Log()
+        ' An empty file puts no program but this one in front.
+        File.WriteAllText(Environment.GetEnvironmentVariable("USER32_FOREGROUND"), "")
         startUIThread()
         uiException = Nothing
     End Sub
@@ -81,9 +92,7 @@ Friend Module TestSupport
         Dim program As String = Path.Combine(Path.GetTempPath(), name)
         If Not File.Exists(program) Then File.Copy("/bin/sleep", program)
         Dim started As Process = Process.Start(New ProcessStartInfo(program, "60") With {.UseShellExecute = False})
-        Dim foregroundFile As String = Path.GetTempFileName()
-        File.WriteAllText(foregroundFile, CStr(started.Id))
-        Environment.SetEnvironmentVariable("USER32_FOREGROUND", foregroundFile)
+        makeForeground(started.Id)
         Return started
     End Function
 
