@@ -26,8 +26,10 @@ Public Class PresentationTests
     Private Function connectToRunningShow(ByVal host As ProgramHost) As Phone
         CreateObject("PowerPoint.Application").ActivePresentation.SlideShowSettings.Run()
         Dim phone As Phone = host.connectPhone()
-        Assert.Equal("PRESENTATION", phone.waitFor("SWITCHMODE")(1))
-        Assert.Equal({"PRESENTATIONSWITCHSLIDE", "1", "2"}, phone.waitFor("PRESENTATIONSWITCHSLIDE"))
+        ' The poller may report the slide before the mode switch reaches the phone.
+        Dim messages As Dictionary(Of String, String()) = phone.waitForEach("SWITCHMODE", "PRESENTATIONSWITCHSLIDE")
+        Assert.Equal("PRESENTATION", messages("SWITCHMODE")(1))
+        Assert.Equal({"PRESENTATIONSWITCHSLIDE", "1", "2"}, messages("PRESENTATIONSWITCHSLIDE"))
         Return phone
     End Function
 

@@ -295,13 +295,28 @@ Friend Class Phone
     ''' other messages on the way are skipped.
     ''' </summary>
     Public Function waitFor(ByVal tag As String) As String()
+        Return waitForEach(tag)(tag)
+    End Function
+
+    ''' <summary>
+    ''' Reads until a message with each tag has come, in any order, and returns the fields of each
+    ''' by tag; heartbeats and other messages on the way are skipped, for 20 seconds at most.
+    ''' </summary>
+    Public Function waitForEach(ParamArray tags() As String) As Dictionary(Of String, String())
+        Dim found As New Dictionary(Of String, String())
         Dim skipped As String = ""
-        Do
+        Dim watch As Stopwatch = Stopwatch.StartNew()
+        While found.Count < tags.Length
             Dim line As String = readLine()
-            If line Is Nothing Then Throw New IOException("The connection closed before " & tag & ", after: " & skipped)
+            If line Is Nothing Then Throw New IOException("The connection closed before " & String.Join(", ", tags) & ", after: " & skipped)
             skipped &= line & " | "
-            If line = tag OrElse line.StartsWith(tag & EOR) Then Return line.Split(EOR(0))
-        Loop
+            Dim fields() As String = line.Split(EOR(0))
+            If tags.Contains(fields(0)) AndAlso Not found.ContainsKey(fields(0)) Then found(fields(0)) = fields
+            If found.Count < tags.Length AndAlso watch.ElapsedMilliseconds > 20000 Then
+                Throw New TimeoutException("No " & String.Join(", ", tags) & " within 20 s, after: " & skipped)
+            End If
+        End While
+        Return found
     End Function
 
     Public Function readBytes(ByVal count As Integer) As Byte()
