@@ -14,11 +14,11 @@ Friend Module TestSupport
         End Get
     End Property
 
+    Private standInFilesNamed As Boolean
+
     ''' <summary>
     ''' Default settings, no stored keys, and emptied files for the user32 stand-in.
     ''' </summary>
-    Private standInFilesNamed As Boolean
-
     Friend Sub resetProgramState()
         ' Mono resets only settings already read, so one is read first.
         settings.Password.ToString()
