@@ -377,12 +377,13 @@ Public Class frmMediaKeys
         ' Stores edits to the previous program under its title before currentTitle is replaced.
         saveKeysForSelectedItem()
         Dim filenameInfo As System.Diagnostics.FileVersionInfo = System.Diagnostics.FileVersionInfo.GetVersionInfo(OpenFileDialog1.FileName)
-        currentTitle = Utils.GetFileNameFromPath(OpenFileDialog1.FileName, True)
-        currentPath = OpenFileDialog1.FileName
+        ' A file without version information is refused while the previous program is still current.
         If filenameInfo.FileDescription Is Nothing Then
             MsgBox("Error getting application name")
             Exit Sub
         End If
+        currentTitle = Utils.GetFileNameFromPath(OpenFileDialog1.FileName, True)
+        currentPath = OpenFileDialog1.FileName
 
         currentDescription = filenameInfo.FileDescription
         ' An executable with an empty description is shown under its file name.

@@ -284,14 +284,14 @@ Public Class frmWebKeys
             ' The previous program's fields are saved while currentTitle still holds its name.
             saveKeysForSelectedItem()
             Dim versionInfo As FileVersionInfo = FileVersionInfo.GetVersionInfo(OpenFileDialog1.FileName)
-            currentTitle = Utils.GetFileNameFromPath(OpenFileDialog1.FileName, True)
-            currentPath = OpenFileDialog1.FileName
-            ' This exit happens before the combo entry is added, though currentTitle and
-            ' currentPath already hold the chosen file.
+            ' This exit happens before the combo entry is added, while currentTitle and currentPath
+            ' still hold the previous program.
             If versionInfo.FileDescription Is Nothing Then
                 MsgBox("Error getting application name")
                 Exit Sub
             End If
+            currentTitle = Utils.GetFileNameFromPath(OpenFileDialog1.FileName, True)
+            currentPath = OpenFileDialog1.FileName
             currentDescription = versionInfo.FileDescription
             ' An empty FileDescription falls back to the title, so the combo never shows a blank
             ' entry.

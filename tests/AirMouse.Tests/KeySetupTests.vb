@@ -16,6 +16,19 @@ Public Class KeySetupTests
                   End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Adds a file without version information through a dialog's hidden Add button, and closes
+    ''' the message that refuses it.
+    ''' </summary>
+    Private Shared Sub addFileWithoutDescription(ByVal host As ProgramHost, ByVal dialog As Form, ByVal openFile As OpenFileDialog)
+        Dim noDescription As String = Path.Combine(Path.GetTempPath(), "nodescription.exe")
+        File.WriteAllText(noDescription, "not a program")
+        host.startOnUI(Sub() dialog.GetType().GetMethod("cmdAdd_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dialog, {Nothing, EventArgs.Empty}))
+        chooseFile(host, openFile, noDescription)
+        Dim message As Form = waitForForm(Of Form)(host, Function(shown) shown.GetType().Name = "MessageBoxForm")
+        host.onUI(Sub() message.Close())
+    End Sub
+
     Private Shared Function storedProgram(ByVal description As String, ByVal ParamArray keys() As String) As HashMap
         Dim program As New HashMap
         program.setValue("TYPE", "WEB")
@@ -68,6 +81,8 @@ Public Class KeySetupTests
             host.onUI(Sub() host.form.cmdProgramSetup.PerformClick())
             Dim media As frmMediaKeys = openDialog(Of frmMediaKeys)(host, host.form.cmdShowMediaKeys)
             host.onUI(Sub() media.listPrograms.SelectedIndex = 0)
+            ' A file that is refused leaves the program shown the current one.
+            addFileWithoutDescription(host, media, media.OpenFileDialog1)
             ' The program list and its buttons sit hidden in the designer, so Add is clicked through its handler.
             host.startOnUI(Sub() GetType(frmMediaKeys).GetMethod("cmdAdd_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(media, {media.cmdAdd, EventArgs.Empty}))
             chooseFile(host, media.OpenFileDialog1, newPlayer)
@@ -78,6 +93,7 @@ Public Class KeySetupTests
             closeDialog(host, media.cmdDone)
 
             Dim stored As HashMap = SettingsMod.getSettingsForKey("ProgramKeys")
+            Assert.Equal(2, stored.Count)
             Assert.Equal({"Enter", "MEDIA", newPlayer}, {stored("newplayer")("PLAYPAUSE"), stored("newplayer")("TYPE"), stored("newplayer")("PATH")})
             Assert.Equal({"Space", "/usr/bin/oldplayer"}, {stored("oldplayer")("PLAYPAUSE"), stored("oldplayer")("PATH")})
 
@@ -133,6 +149,7 @@ Public Class KeySetupTests
             Dim web As frmWebKeys = openDialog(Of frmWebKeys)(host, host.form.cmdShowWebKeys)
             chooseEnter(host, web.cmdKeys1)
             Assert.True(waitUntil(Function() host.onUI(Function() web.txtKey1.Text) = "Enter"))
+            addFileWithoutDescription(host, web, web.OpenFileDialog1)
             closeDialog(host, web.cmdDone)
             Assert.Empty(SettingsMod.getSettingsForKey("ProgramKeys"))
         End Using
