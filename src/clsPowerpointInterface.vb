@@ -303,6 +303,7 @@ bye:
 
         Catch ex As Exception
             Console.WriteLine("Save image " & ex.Message)
+            Utils.deleteFile(tmpF)
             GoTo bye
 
         End Try
@@ -312,9 +313,15 @@ bye:
 
         tmpF = Path.GetTempFileName
 
-        ' Get the slide's image 
-        Me.exportPresentationSlide(index, tmpF, "png", targetSlideSize.Width, targetSlideSize.Height)
-        img = Bitmap.FromFile(tmpF)
+        ' Get the slide's image. A failed export leaves the temp file empty, and loading it throws.
+        Try
+            Me.exportPresentationSlide(index, tmpF, "png", targetSlideSize.Width, targetSlideSize.Height)
+            img = Bitmap.FromFile(tmpF)
+        Catch ex As Exception
+            Console.WriteLine("Save image " & ex.Message)
+            Utils.deleteFile(tmpF)
+            GoTo bye
+        End Try
 
         note = ""
         title = ""
@@ -907,11 +914,11 @@ bye:
         Dim sb As StringBuilder = New StringBuilder()
 
         Dim index2 As Integer
-        ' Requires the index tables from buildIndexTable, which hold the visible slides under their
-        ' real index. Entries are separated by EOGChar, and each holds the table value and caption
-        ' separated by EOUChar.
+        ' Reads the index tables from buildIndexTable, which hold the visible slides under their
+        ' real index; without them the listing is empty. Entries are separated by EOGChar, and each
+        ' holds the table value and caption separated by EOUChar.
         For index2 = 1 To totalSlides
-            If slideIndexHash.ContainsKey(index2) Then
+            If slideIndexHash IsNot Nothing AndAlso slideIndexHash.ContainsKey(index2) Then
                 index = slideIndexHash(index2)
                 note = slideInfoHash(index2)
                 If sb.Length > 0 Then

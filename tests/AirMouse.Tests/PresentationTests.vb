@@ -48,6 +48,9 @@ Public Class PresentationTests
     <Fact>
     Public Sub slideInfoBringsNotesTitleAndJpeg()
         Using host As New ProgramHost, phone As Phone = connectToRunningShow(host)
+            Dim tempFiles() As String = Directory.GetFiles(Path.GetTempPath(), "tmp*.tmp")
+            ' A slide past the end has no picture to send.
+            phone.send("PROGRAMKEY", "PRESENTATIONSLIDEINFO", "9")
             phone.send("PROGRAMKEY", "PRESENTATIONSLIDEINFO", "2")
             Dim fileMessage() As String = phone.waitFor("FILE")
             Assert.Equal("Slide2.jpg", fileMessage(1))
@@ -58,6 +61,7 @@ Public Class PresentationTests
             End Using
             Assert.Equal({"PRESENTATIONSLIDEINFO", String.Join(US, "2", "2", "Wrap up", "Summary", "Slide2.jpg", "0")},
                          phone.waitFor("PRESENTATIONSLIDEINFO"))
+            Assert.True(waitUntil(Function() Not Directory.GetFiles(Path.GetTempPath(), "tmp*.tmp").Except(tempFiles).Any()), "A slide's temporary file was left")
         End Using
     End Sub
 
