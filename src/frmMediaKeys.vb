@@ -391,6 +391,7 @@ Public Class frmMediaKeys
 
         supressEvents = True
         programProcessNames.Add(currentTitle)
+        cmbPrograms.Items.Add(currentDescription)
         listPrograms.SelectedIndex = listPrograms.Items.Add(currentDescription)
         supressEvents = False
 

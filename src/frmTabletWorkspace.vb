@@ -76,6 +76,7 @@ Public Class frmTabletWorkspace
         objGraphics.DrawLine(objPen, m_intxAxis, _
         m_intyAxis + CInt(m_diameter / 2), m_intxAxis, _
         m_intyAxis + m_intHeight - CInt(m_diameter / 2))
+        objPen.Dispose()
 
     End Sub
 End Class

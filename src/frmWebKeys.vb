@@ -142,7 +142,7 @@ Public Class frmWebKeys
             iMap.setValue("BROWSERPLUS", plusKey)
             iMap.setValue("BROWSERMINUS", minusKey)
             iMap.setValue("BROWSERBOOKMARKS", bookmarksKey)
-            iMap.setValue("BROWSERLOCATION", bookmarksKey)
+            iMap.setValue("BROWSERLOCATION", browserLocation)
             iMap.setValue("TYPE", "WEB")
             iMap.setValue("PATH", path)
             iMap.setValue("DESCRIPTION", description)
