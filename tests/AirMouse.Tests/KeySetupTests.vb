@@ -17,14 +17,21 @@ Public Class KeySetupTests
     End Sub
 
     ''' <summary>
-    ''' Adds a file without version information through a dialog's hidden Add button, and closes
-    ''' the message that refuses it.
+    ''' Adds a file through a Program Setup dialog's Add button. The program list and its buttons
+    ''' sit hidden in the designer, so Add is clicked through its handler.
+    ''' </summary>
+    Private Shared Sub addFile(ByVal host As ProgramHost, ByVal dialog As Form, ByVal openFile As OpenFileDialog, ByVal fileName As String)
+        host.startOnUI(Sub() dialog.GetType().GetMethod("cmdAdd_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dialog, {Nothing, EventArgs.Empty}))
+        chooseFile(host, openFile, fileName)
+    End Sub
+
+    ''' <summary>
+    ''' Adds a file without version information, and closes the message that refuses it.
     ''' </summary>
     Private Shared Sub addFileWithoutDescription(ByVal host As ProgramHost, ByVal dialog As Form, ByVal openFile As OpenFileDialog)
         Dim noDescription As String = Path.Combine(Path.GetTempPath(), "nodescription.exe")
         File.WriteAllText(noDescription, "not a program")
-        host.startOnUI(Sub() dialog.GetType().GetMethod("cmdAdd_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dialog, {Nothing, EventArgs.Empty}))
-        chooseFile(host, openFile, noDescription)
+        addFile(host, dialog, openFile, noDescription)
         Dim message As Form = waitForForm(Of Form)(host, Function(shown) shown.GetType().Name = "MessageBoxForm")
         host.onUI(Sub() message.Close())
     End Sub
@@ -83,9 +90,7 @@ Public Class KeySetupTests
             host.onUI(Sub() media.listPrograms.SelectedIndex = 0)
             ' A file that is refused leaves the program shown the current one.
             addFileWithoutDescription(host, media, media.OpenFileDialog1)
-            ' The program list and its buttons sit hidden in the designer, so Add is clicked through its handler.
-            host.startOnUI(Sub() GetType(frmMediaKeys).GetMethod("cmdAdd_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(media, {media.cmdAdd, EventArgs.Empty}))
-            chooseFile(host, media.OpenFileDialog1, newPlayer)
+            addFile(host, media, media.OpenFileDialog1, newPlayer)
             Assert.True(waitUntil(Function() host.onUI(Function() media.listPrograms.Items.Count) = 2))
             Assert.Equal("AirMouse.Stubs", host.onUI(Function() media.listPrograms.SelectedItem))
             chooseEnter(host, media.cmdKeys1)
