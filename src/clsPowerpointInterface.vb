@@ -120,31 +120,18 @@ Public Class clsPowerpointInterface
         End If
 
 
-        pollPresentaionPowerpoint()
+        pollPresentationPowerpoint()
 
     End Sub
 
-    Public Sub pollPresentaionPowerpoint()
+    Public Sub pollPresentationPowerpoint()
 
         Dim nextSlideIndex As Integer
         Dim prevSlideIndex As Integer
 
-        Dim isFirst As Boolean
-
-        If slideNumber = -1 Then
-            isFirst = True
-
-        End If
-
-        Dim shouldForce As Boolean = False
-
-
         Utils.writeDebugLog("Start Presentation Polling")
 
         Try
-
-
-            Dim indx As Integer = 0
 
             ' setSlideStats returns a Boolean through an Integer, so True arrives as -1 and Not
             ' gives 0. Returning 1 for success would make Not yield -2, which is still true, and
@@ -163,11 +150,9 @@ Public Class clsPowerpointInterface
 
             End If
 
-            indx = currentSlideIndex
-
             Utils.writeDebugLog("Is Polling")
             '/////////////////////////////////////////////// We have access to the slide information:
-            pendingSlideNumber = indx
+            pendingSlideNumber = currentSlideIndex
 
             ' A change is reported only when the real slide index differs from the last one sent.
             ' slideNumber = -1 means nothing has been reported yet.
@@ -197,9 +182,7 @@ Public Class clsPowerpointInterface
 
                 ' The device is given the visible position and visible count, not the real index,
                 ' so hidden slides never show up in its numbering.
-                Dim index As Integer = currentAdjustedIndex
-
-                notifyPresentationSlideChange(index, totalVisibleSlides)
+                notifyPresentationSlideChange(currentAdjustedIndex, totalVisibleSlides)
                 slideNumber = pendingSlideNumber
 
             End If
@@ -243,14 +226,9 @@ bye:
         Dim tmpF As String
         Dim frameCount As Integer
 
-        Dim adjustedIndex As Integer
-        Dim originalIndex As Integer
-        Dim d As String
-        Dim slideName As Object
+        Dim slideInfo As String
+        Dim slideName As String
         Dim img As System.Drawing.Bitmap
-
-        originalIndex = theIndex
-        adjustedIndex = 0
 
         Try
 
@@ -262,14 +240,14 @@ bye:
             ' The native slide size is measured once by exporting slide 1 to a temp file. It stays
             ' cached until initPolling zeroes it.
             If (slideSize.Width + slideSize.Height) = 0 Then
-                Dim img2 As Image
+                Dim firstSlideImage As Image
                 tmpF = Path.GetTempFileName
 
                 ' Get the slide's computed size
                 Me.exportPresentationSlide(1, tmpF, "png")
-                img2 = Bitmap.FromFile(tmpF)
-                slideSize = img2.Size
-                img2.Dispose()
+                firstSlideImage = Bitmap.FromFile(tmpF)
+                slideSize = firstSlideImage.Size
+                firstSlideImage.Dispose()
                 Utils.deleteFile(tmpF)
 
             End If
@@ -309,8 +287,6 @@ bye:
         End Try
 
 
-        d = ""
-
         tmpF = Path.GetTempFileName
 
         ' Get the slide's image. A failed export leaves the temp file empty, and loading it throws.
@@ -345,9 +321,9 @@ bye:
 
         ' Fields are joined by EOUChar in this order: visible number, visible count, notes, title,
         ' image file name, animation count. The device parses them by position.
-        d = originalIndex & Globals.EOUChar & totalVisibleSlides & Globals.EOUChar & note & Globals.EOUChar & title & Globals.EOUChar & slideName & Globals.EOUChar & frameCount
+        slideInfo = theIndex & Globals.EOUChar & totalVisibleSlides & Globals.EOUChar & note & Globals.EOUChar & title & Globals.EOUChar & slideName & Globals.EOUChar & frameCount
 
-        Me.sendDataToClient("PRESENTATIONSLIDEINFO" & Globals.EORChar & d)
+        Me.sendDataToClient("PRESENTATIONSLIDEINFO" & Globals.EORChar & slideInfo)
 
         jpegData = Nothing
         img.Dispose()
@@ -362,7 +338,7 @@ bye:
 
     Public Sub sendPowerpointSlideListing()
 
-        Dim data As Object
+        Dim data As String
 
         data = getPowerpointSlideListing()
         If data.Length > 0 Then
@@ -397,15 +373,7 @@ bye:
                 exitPresentationSlideshow()
 
             Else
-                Dim x As Integer
-                Dim a As Integer
-                Dim i As Integer
-                a = 0
-                x = 0
-                i = 0
-                i = Me.getRealIndexFromSlideNumber(index)
-
-                gotoPresentationSlideAtIndex(i)
+                gotoPresentationSlideAtIndex(Me.getRealIndexFromSlideNumber(index))
 
             End If
 
@@ -430,25 +398,22 @@ bye:
 
         Dim retV As Boolean = False
         Dim caption As String
-        slideIndexHash = Nothing
         slideIndexHash = New HashMap
-
-        slideInfoHash = Nothing
         slideInfoHash = New HashMap
 
         Dim n As Integer
 
         Dim powerpointObj As Object
-        Dim slide As Object
+        Dim slideShowObj As Object
         powerpointObj = createPowerpointObject()
 
-        slide = powerpointObj.ActivePresentation.SlideShowWindow
+        slideShowObj = powerpointObj.ActivePresentation.SlideShowWindow
 
         retV = True
 
         Try
 
-            n = slide.View.Slide.slideIndex
+            n = slideShowObj.View.Slide.slideIndex
 
             totalSlides = powerpointObj.ActivePresentation.Slides.count
 
@@ -649,33 +614,27 @@ bye:
     Public Function setSlideStats() As Integer
         Dim b As Boolean = False
         Dim powerpointObj As Object
-        Dim indx As Object = 0
+        Dim attempt As Integer = 0
 
         powerpointObj = createPowerpointObject()
 
 
-        ' Tries up to nine times (indx 0 to 8), one second apart, so a show that is still opening
+        ' Tries up to nine times (attempt 0 to 8), one second apart, so a show that is still opening
         ' gets time to appear. A stop request ends the wait early. A failed call can therefore
         ' hold the polling thread for about nine seconds.
-        While indx <= 8
+        While attempt <= 8
 
-            Dim test As Object = ""
             Dim slideShowObj As Object
 
             Try
 
                 slideShowObj = powerpointObj.ActivePresentation.SlideShowWindow
 
-                test = "0"
                 currentSlideShowState = slideShowObj.View.State
-                test = "A"
 
                 currentSlideIndex = slideShowObj.View.Slide.slideIndex
 
-                test = "B"
                 totalSlides = powerpointObj.ActivePresentation.Slides.count
-
-                test = "C"
 
                 If slideIndexHash Is Nothing = True Then
                     buildIndexTable()
@@ -684,9 +643,7 @@ bye:
                 End If
 
 
-                test = "D"
                 currentAdjustedIndex = slideIndexHash(currentSlideIndex)
-                test = "E"
                 b = True
 
             Catch ex As Exception
@@ -700,7 +657,7 @@ bye:
                 Exit While
             End If
 
-            indx = indx + 1
+            attempt = attempt + 1
 
             If gotStopRequest Then
                 Exit While
@@ -731,16 +688,16 @@ bye:
     ''' happens when the count is 0. adjustedIndex is the current slide's visible position, or 0 if
     ''' that slide is hidden.
     ''' </summary>
-    Public Function getSlideStats22(ByRef withVisibleSlides As Integer, ByRef adjustedIndex As Integer, ByRef totalSlides As Integer, ByRef index As Integer) As Integer
+    Public Function getSlideStats(ByRef withVisibleSlides As Integer, ByRef adjustedIndex As Integer, ByRef totalSlides As Integer, ByRef index As Integer) As Integer
         Dim b As Boolean = False
         Dim powerpointObj, slideShowObj As Object
-        Dim indx As Object = 0
+        Dim attempt As Integer = 0
 
         powerpointObj = createPowerpointObject()
         slideShowObj = powerpointObj.ActivePresentation.SlideShowWindow
 
 
-        While indx <= 1
+        While attempt <= 1
             ' Poll twice to be sure a page was turned
 
             index = powerpointObj.ActivePresentation.SlideShowWindow.View.Slide.slideIndex
@@ -773,7 +730,7 @@ bye:
                 Exit While
             End If
 
-            indx = indx + 1
+            attempt = attempt + 1
 
             If gotStopRequest Then
                 Exit While
@@ -810,7 +767,7 @@ bye:
             Dim powerpointObj As Object
             Dim slideShowObj As Object
             Dim i As Integer
-            Dim realIndex As Object
+            Dim realIndex As Integer
             Dim totalSlides As Integer
             Dim visIndex As Integer
 
@@ -900,40 +857,40 @@ bye:
 
     End Function
 
-    Public Function getPowerpointSlideListing()
+    Public Function getPowerpointSlideListing() As String
 
-        Dim json As String = ""
+        Dim listing As String = ""
 
 
-        Dim note As String
-        Dim index As String
+        Dim caption As String
+        Dim visibleIndex As String
 
         ' While this flag is set the background poll skips its cycle instead of touching
         ' PowerPoint.
         slideShowIsBusy = True
         Dim sb As StringBuilder = New StringBuilder()
 
-        Dim index2 As Integer
+        Dim realIndex As Integer
         ' Reads the index tables from buildIndexTable, which hold the visible slides under their
         ' real index; without them the listing is empty. Entries are separated by EOGChar, and each
         ' holds the table value and caption separated by EOUChar.
-        For index2 = 1 To totalSlides
-            If slideIndexHash IsNot Nothing AndAlso slideIndexHash.ContainsKey(index2) Then
-                index = slideIndexHash(index2)
-                note = slideInfoHash(index2)
+        For realIndex = 1 To totalSlides
+            If slideIndexHash IsNot Nothing AndAlso slideIndexHash.ContainsKey(realIndex) Then
+                visibleIndex = slideIndexHash(realIndex)
+                caption = slideInfoHash(realIndex)
                 If sb.Length > 0 Then
                     sb.Append(Globals.EOGChar)
                 End If
 
-                sb.Append(index & Globals.EOUChar & note)
+                sb.Append(visibleIndex & Globals.EOUChar & caption)
             End If
 
         Next
 
-        json = sb.ToString()
+        listing = sb.ToString()
         sb = Nothing
         slideShowIsBusy = False
-        Return json
+        Return listing
 
     End Function
 
