@@ -102,7 +102,7 @@ Module InputMod
     ''' Plays a key string as frmNewHotkey stores it ("Control+Alt+F4"), several joined by ","
     ''' in turn. Click clicks the left button; Minimize and Maximize act on the foreground window.
     ''' </summary>
-    Public Sub sendFromattedKeys(ByVal keyString As String)
+    Public Sub sendFormattedKeys(ByVal keyString As String)
         For Each keyPress As String In Split(keyString, ",")
             Dim keyStart As Integer = InStrRev(keyPress, "+")
             Dim key As String = Mid(keyPress, keyStart + 1)

@@ -118,7 +118,7 @@ Partial Public Class frmMain
 
     Private startScreenPos As Point
     Private startDeviceX As Single
-    Private staryDeviceY As Single
+    Private startDeviceY As Single
     Private prevX As Single
     Private prevY As Single
     Private lastAction As TimeSpan
@@ -144,7 +144,7 @@ Partial Public Class frmMain
     Private IPCnt As Integer
     Private slideNumber As Integer
     Private pollingPresentationApp As Boolean
-    Private supressNextNotification As Boolean
+    Private suppressNextNotification As Boolean
     Private didPauseAsInterrupt As Boolean
     Private pausedMedia As String
     ' The last program other than this one that came to the front; Program Setup opens on it.
@@ -181,7 +181,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Function applyModifersToScroll(ByVal thisModifierKeys As String, ByVal scrollUp As Boolean) As Object
+    Private Function applyModifiersToScroll(ByVal thisModifierKeys As String, ByVal scrollUp As Boolean) As Object
 
 
         If thisModifierKeys = "ALT" Or thisModifierKeys = "CTRL" Then
@@ -229,7 +229,7 @@ Partial Public Class frmMain
             If keyChar.ToLower = "b1" Then
                 If currentAppKeySettings.ContainsKey("SCROLLMAPPING") Then
                     If currentAppKeySettings.Item("SCROLLMAPPING") Then
-                        sendFromattedKeys("ENTER")
+                        sendFormattedKeys("ENTER")
                         Return True
                     End If
                 End If
@@ -246,18 +246,18 @@ Partial Public Class frmMain
 
                     If scrollDistanceY > 30 Then
                         If scrollUp Then
-                            sendFromattedKeys("DOWN")
+                            sendFormattedKeys("DOWN")
                         Else
-                            sendFromattedKeys("UP")
+                            sendFormattedKeys("UP")
                         End If
                         scrollDistanceY = 0
                         scrollDistanceX = 0
                     End If
                     If scrollDistanceX > 20 Then
                         If scrollRight Then
-                            sendFromattedKeys("RIGHT")
+                            sendFormattedKeys("RIGHT")
                         Else
-                            sendFromattedKeys("LEFT")
+                            sendFormattedKeys("LEFT")
                         End If
                         scrollDistanceY = 0
                         scrollDistanceX = 0
@@ -300,7 +300,7 @@ Partial Public Class frmMain
         If (stringIsCode(keyString, codeString)) Then
             runScript(codeString, False)
         Else
-            sendFromattedKeys(keyString)
+            sendFormattedKeys(keyString)
         End If
 
     End Sub
@@ -336,7 +336,7 @@ Partial Public Class frmMain
         Next
 
 
-        Dim old_data = Clipboard.GetDataObject
+        Dim oldClipboard = Clipboard.GetDataObject
         Dim nextPrev As String = ""
 
         If isNext Then
@@ -351,7 +351,7 @@ Partial Public Class frmMain
 
         sendKey(-1, "ENTER", "")
 
-        Clipboard.SetDataObject(old_data)
+        Clipboard.SetDataObject(oldClipboard)
     End Sub
 
     Private Sub switchToMode(ByVal mode As String)
@@ -503,8 +503,8 @@ Partial Public Class frmMain
         If Not isConnected() Then
             didDisconnect()
         Else
-            Dim ellapsedMouseTime = Now.TimeOfDay - lastMouseAction
-            If (ellapsedMouseTime.TotalMilliseconds() > 500) Then
+            Dim elapsedMouseTime = Now.TimeOfDay - lastMouseAction
+            If (elapsedMouseTime.TotalMilliseconds() > 500) Then
             End If
 
             If pollCount = 60 Then
@@ -516,8 +516,8 @@ Partial Public Class frmMain
 
         End If
 
-        Dim ellapsed = Now.TimeOfDay - lastAction
-        If (ellapsed.TotalMilliseconds() > 2000 And lastAction <> Nothing) Then
+        Dim elapsed = Now.TimeOfDay - lastAction
+        If (elapsed.TotalMilliseconds() > 2000 And lastAction <> Nothing) Then
             If isConnected() Then
                 updateStatus("Connected", Color.Green)
             Else
@@ -640,7 +640,7 @@ Partial Public Class frmMain
             typeString = "OTHER"
         End If
 
-        If supressNextNotification Then
+        If suppressNextNotification Then
             Return
         End If
 
@@ -798,7 +798,7 @@ Partial Public Class frmMain
         startScreenPos = Cursor.Position
 
         startDeviceX = startX
-        staryDeviceY = startY
+        startDeviceY = startY
 
     End Sub
 
@@ -859,19 +859,19 @@ Partial Public Class frmMain
 
         Dim ipList() As System.Net.IPAddress = lp_objIPHost.AddressList
 
-        Dim Adresses As New Collection
+        Dim addresses As New Collection
 
         For Each ipAddress As System.Net.IPAddress In ipList
             If ipAddress.AddressFamily = Sockets.AddressFamily.InterNetwork Then
-                Adresses.Add(ipAddress.ToString, Nothing, Nothing, Nothing)
+                addresses.Add(ipAddress.ToString, Nothing, Nothing, Nothing)
             End If
         Next ipAddress
 
-        Return isTetheredIP(Adresses)
+        Return isTetheredIP(addresses)
 
     End Function
 
-    Private Function isTetheredIP(ByVal IPList As Collection) As Boolean 'Call with System.Net.IPadress()
+    Private Function isTetheredIP(ByVal IPList As Collection) As Boolean 'Call with a Collection of IP address strings
 
         Dim foundTethered As Boolean = False
 
@@ -1049,7 +1049,7 @@ Partial Public Class frmMain
     ''' mapping takes the distance as keys; else the wheel turns, scaled by the scroll speeds.
     ''' </summary>
     Private Sub scrollScreen(ByVal dx As Single, ByVal dy As Single, ByVal modifiers As String)
-        If applyModifersToScroll(UCase(modifiers), dy > 0) Then Exit Sub
+        If applyModifiersToScroll(UCase(modifiers), dy > 0) Then Exit Sub
         scrollDistanceX = scrollDistanceX + Math.Abs(dx)
         scrollDistanceY = scrollDistanceY + Math.Abs(dy)
         If sendProgramScroll(dy > 0, dx > 0) Then Exit Sub

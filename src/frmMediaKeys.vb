@@ -26,12 +26,12 @@ Public Class frmMediaKeys
     Dim currentTitle As String
     Dim currentPath As String
     Dim currentDescription As String
-    Dim supressEvents As Boolean
+    Dim suppressEvents As Boolean
     Dim keySettingsClass As clsKeySettings
 
     Dim modifyKey As String
 
-    Private Sub frmHotKeys_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMediaKeys_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         loadSettings()
     End Sub
 
@@ -140,9 +140,9 @@ Public Class frmMediaKeys
         End If
 
         ' The program the dialog opens on is shown selected.
-        supressEvents = True
+        suppressEvents = True
         listPrograms.SelectedIndex = indexOfName(programProcessNames, currentTitle)
-        supressEvents = False
+        suppressEvents = False
 
         ' The dialog always opens on the first tab.
         TabControl1.SelectedTab = TabControl1.TabPages(0)
@@ -361,7 +361,7 @@ Public Class frmMediaKeys
 
     Private Sub cmbPrograms_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPrograms.SelectedIndexChanged
         ' Set while the lists are changed in code, so those changes do not save or load fields.
-        If supressEvents Then Exit Sub
+        If suppressEvents Then Exit Sub
 
         saveKeysForSelectedItem()
         loadKeysForSelectedItem()
@@ -389,11 +389,11 @@ Public Class frmMediaKeys
         ' An executable with an empty description is shown under its file name.
         If currentDescription = "" Then currentDescription = currentTitle
 
-        supressEvents = True
+        suppressEvents = True
         programProcessNames.Add(currentTitle)
         cmbPrograms.Items.Add(currentDescription)
         listPrograms.SelectedIndex = listPrograms.Items.Add(currentDescription)
-        supressEvents = False
+        suppressEvents = False
 
         ' A newly added program starts with every field empty and scroll mapping off.
         clearAll()
@@ -418,7 +418,7 @@ Public Class frmMediaKeys
 
         mySettings.Remove(currentTitle)
         ' Stops the selection changes below from running the save and load in the change handlers.
-        supressEvents = True
+        suppressEvents = True
 
         ' Removes from the collection with the same +1 offset, keeping it in step with
         ' listPrograms.
@@ -429,13 +429,13 @@ Public Class frmMediaKeys
             listPrograms.SelectedIndex = listPrograms.Items.Count - 1
         End If
         loadKeysForSelectedItem()
-        supressEvents = False
+        suppressEvents = False
 
     End Sub
 
     Private Sub listPrograms_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listPrograms.SelectedIndexChanged
         updateActionButtonStatus()
-        If supressEvents Then Exit Sub
+        If suppressEvents Then Exit Sub
 
         saveKeysForSelectedItem()
         loadKeysForSelectedItem()

@@ -4,7 +4,7 @@
 Public Class frmWebKeys
 
 
-    Private Sub frmHotKeys_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmWebKeys_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         loadSettings()
     End Sub
 
@@ -22,7 +22,7 @@ Public Class frmWebKeys
     Private currentPath As String
     Private currentDescription As String
 
-    Private supressEvents As Boolean
+    Private suppressEvents As Boolean
 
     ''' <summary>
     ''' Sets up a program not yet in the settings. loadSettings keeps these values when the title is
@@ -95,9 +95,9 @@ Public Class frmWebKeys
             fraMain.Text = currentDescription & " Setup"
         End If
         ' The program the dialog opens on is shown selected.
-        supressEvents = True
+        suppressEvents = True
         cmbPrograms.SelectedIndex = indexOfName(programProcessNames, currentTitle)
-        supressEvents = False
+        suppressEvents = False
     End Sub
     ''' <summary>
     ''' Cancel closes without calling saveSettingsForKey.
@@ -268,7 +268,7 @@ Public Class frmWebKeys
     ''' The fields are written under currentTitle before the selection's keys are loaded.
     ''' </summary>
     Private Sub cmbPrograms_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPrograms.SelectedIndexChanged
-        If supressEvents Then
+        If suppressEvents Then
             Exit Sub
         End If
         saveKeysForSelectedItem()
@@ -300,11 +300,11 @@ Public Class frmWebKeys
             End If
             ' Events are suppressed while selecting the new entry. Otherwise the handler would
             ' save the still-shown fields under the new currentTitle before clearAll empties them.
-            supressEvents = True
+            suppressEvents = True
             programProcessNames.Add(currentTitle)
             index = cmbPrograms.Items.Add(currentDescription)
             cmbPrograms.SelectedIndex = index
-            supressEvents = False
+            suppressEvents = False
             clearAll()
         End If
 
@@ -323,7 +323,7 @@ Public Class frmWebKeys
         ' A title that is not in mySettings leaves both lists unchanged.
         If mySettings.ContainsKey(currentTitle) Then
             mySettings.Remove(currentTitle)
-            supressEvents = True
+            suppressEvents = True
             ' Both removals use the same SelectedIndex. The Collection entry goes first because
             ' RemoveAt on the combo changes SelectedIndex.
             programProcessNames.Remove(cmbPrograms.SelectedIndex + 1)
@@ -334,7 +334,7 @@ Public Class frmWebKeys
                 cmbPrograms.SelectedIndex = cmbPrograms.Items.Count - 1
             End If
             loadKeysForSelectedItem()
-            supressEvents = False
+            suppressEvents = False
 
         End If
 
