@@ -1,4 +1,3 @@
-Imports BonjourService
 Public Class clsKeySettings
     Private fieldMapping As HashMap
     Private currentKeySetting As HashMap
@@ -8,11 +7,11 @@ Public Class clsKeySettings
     Public Function getCurrentKeySettings()
         Return currentKeySetting
     End Function
-    Public Sub setCurrentKeySettings(ByRef ccs As HashMap)
-        currentKeySetting = ccs
+    Public Sub setCurrentKeySettings(ByRef keySettings As HashMap)
+        currentKeySetting = keySettings
     End Sub
-    Public Sub setFieldMapping(ByRef fm As HashMap)
-        fieldMapping = fm
+    Public Sub setFieldMapping(ByRef mapping As HashMap)
+        fieldMapping = mapping
     End Sub
     Public Function setHotKeys(ByRef editField As TextBox) As String
         Dim fieldKey As String
@@ -71,18 +70,18 @@ Public Class clsKeySettings
     Public Sub setSettingsForFields()
         Dim de As DictionaryEntry
         Dim tb As TextBox
-        Dim cks As New HashMap
+        Dim keySettings As HashMap
         If currentKeySetting Is Nothing Then Exit Sub
-        cks = currentKeySetting
+        keySettings = currentKeySetting
         For Each de In fieldMapping
             tb = fieldMapping(de.Key)
             ' IndexOf > 0 copies only keys containing NAME after the first character; a key
             ' beginning with NAME is not copied back.
             If de.Key.ToString.IndexOf("NAME") > 0 Then
-                cks.setValue(de.Key, tb.Text)
+                keySettings.setValue(de.Key, tb.Text)
             End If
             ' Every mapped key ends up with an entry, using "" when nothing was stored.
-            If cks(de.Key) Is Nothing Then cks.setValue(de.Key, "")
+            If keySettings(de.Key) Is Nothing Then keySettings.setValue(de.Key, "")
         Next
     End Sub
     Public Sub getSettingsForFields()
