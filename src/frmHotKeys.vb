@@ -86,8 +86,7 @@ Public Class frmHotKeys
         txtBox.Text = ""
         Dim isProgram As Boolean
         If mySettings.ContainsKey(tag.ToLower) Then
-            Dim setting As New HashMap
-            setting = DirectCast(mySettings.Item(tag.ToLower), HashMap)
+            Dim setting As HashMap = DirectCast(mySettings.Item(tag.ToLower), HashMap)
             If Not txtBoxName Is Nothing Then
                 txtBoxName.Text = setting("Name")
             End If
@@ -201,7 +200,6 @@ Public Class frmHotKeys
     End Sub
 
     Private Function setHotKeys(ByRef dataVar As String, ByVal textField As TextBox, ByRef isProgField As Boolean) As String
-        Dim hotKeyStrout As String = ""
         Dim returnVal = False
         ' A stored program path is not passed to the key editor as key data.
         If Not isProgField Then
@@ -210,8 +208,7 @@ Public Class frmHotKeys
         frmNewHotkey.ShowDialog()
         If Not frmNewHotkey.canceled Then
             textField.Text = frmNewHotkey.getDisplayText()
-            hotKeyStrout = frmNewHotkey.getDataString()
-            dataVar = hotKeyStrout
+            dataVar = frmNewHotkey.getDataString()
             ' Accepting a key sequence turns a program slot back into a key slot. Cancelling
             ' leaves the data, text and flag untouched.
             isProgField = False

@@ -181,7 +181,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Function applyModifiersToScroll(ByVal thisModifierKeys As String, ByVal scrollUp As Boolean) As Object
+    Private Function applyModifiersToScroll(ByVal thisModifierKeys As String, ByVal scrollUp As Boolean) As Boolean
 
 
         If thisModifierKeys = "ALT" Or thisModifierKeys = "CTRL" Then
@@ -215,7 +215,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Public Function sendProgramScrollClick(ByVal keyChar As String) As Object
+    Public Function sendProgramScrollClick(ByVal keyChar As String) As Boolean
 
 
         If My.Settings.EnableMiddleMouseButton And keyChar.ToLower = "b1" Then
@@ -551,7 +551,7 @@ Partial Public Class frmMain
     End Function
 
 
-    Private Function getSettingsForApp(ByVal appName As String)
+    Private Function getSettingsForApp(ByVal appName As String) As HashMap
 
         Dim settings = getSettingsForKey("ProgramKeysManaged")
 
@@ -748,7 +748,7 @@ Partial Public Class frmMain
         hwnd = FindWindow("Shell_TrayWnd", String.Empty)
         hwndChild = GetTopWindow(hwnd)
 
-        SendMessage(hwndChild, CType(&H201, IntPtr), System.IntPtr.Zero, System.IntPtr.Zero)
+        SendMessage(hwndChild, &H201, System.IntPtr.Zero, System.IntPtr.Zero)
 
     End Sub
 

@@ -66,7 +66,7 @@ Public Class frmMediaKeys
             If setting("TYPE") = "MEDIA" Then
                 listPrograms.Items.Add(setting("DESCRIPTION"))
                 cmbPrograms.Items.Add(setting("DESCRIPTION"))
-                programProcessNames.Add((keys.Current))
+                programProcessNames.Add(keys.Current)
             End If
         End While
 
@@ -170,7 +170,7 @@ Public Class frmMediaKeys
     Private Sub saveKeysForSelectedItem()
         ' With no current title there is nowhere to store the fields, so nothing is written.
         If currentTitle = "" Then Exit Sub
-        Dim newSetting As New HashMap
+        Dim newSetting As HashMap
         ' The field values must be copied into the key settings before the map is read back, or
         ' the last edits are lost.
         keySettingsClass.setSettingsForFields()

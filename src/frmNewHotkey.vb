@@ -97,12 +97,10 @@ Public Class frmNewHotkey
     End Sub
 
     Private Sub saveHotKey()
-        Dim number As String = Me.hotkeyIndex.ToString()
     End Sub
 
     Public Sub setHotkeyIndex(ByVal index As Integer)
         Me.hotkeyIndex = index
-        Dim number As String = Me.hotkeyIndex.ToString()
     End Sub
     ''' <summary>
     ''' Return keys that have to be held down
@@ -144,7 +142,7 @@ Public Class frmNewHotkey
             keyText += Me.cmbKeys.Text
         ElseIf Me.radioScript.Checked Then
             ' Script entries show only the tag, never the code itself.
-            keyText = CStr(SCRIPT_DISPLAY_TAG)
+            keyText = SCRIPT_DISPLAY_TAG
         End If
 
         Return keyText
@@ -156,7 +154,7 @@ Public Class frmNewHotkey
             ' Keyboard data is the display text, the same format setHotkeyData parses back.
             data = getDisplayText()
         ElseIf Me.radioScript.Checked Then
-            data = CStr(SCRIPT_TAG & Me.txtCode.Text)
+            data = SCRIPT_TAG & Me.txtCode.Text
         End If
         Return data
     End Function

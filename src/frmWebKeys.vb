@@ -8,7 +8,7 @@ Public Class frmWebKeys
         loadSettings()
     End Sub
 
-    Private mySettings As AirMouse.HashMap
+    Private mySettings As HashMap
 
     Private keySettingsClass As clsKeySettings
 
@@ -43,7 +43,7 @@ Public Class frmWebKeys
 
     Private Sub loadSettings()
         Dim iEnumerator As System.Collections.IEnumerator
-        Dim iMap As AirMouse.HashMap
+        Dim iMap As HashMap
 
         keySettingsClass = New clsKeySettings
         mySettings = SettingsMod.getSettingsForKey("ProgramKeys")
@@ -60,7 +60,7 @@ Public Class frmWebKeys
             End If
 
         End While
-        Dim fieldMapping As AirMouse.HashMap
+        Dim fieldMapping As HashMap
         fieldMapping = New HashMap
         fieldMapping.setValue("BROWSERHOME", txtKey1)
         fieldMapping.setValue("BROWSERSEARCH", txtKey2)
@@ -81,12 +81,12 @@ Public Class frmWebKeys
         ' Nothing, reading Length throws.
         If currentTitle.Length > 0 Then
             If (mySettings.ContainsKey(currentTitle)) Then
-                Dim iMap2 As HashMap
-                iMap2 = mySettings(currentTitle)
-                keySettingsClass.setCurrentKeySettings(iMap2)
+                Dim currentSettings As HashMap
+                currentSettings = mySettings(currentTitle)
+                keySettingsClass.setCurrentKeySettings(currentSettings)
                 keySettingsClass.getSettingsForFields()
-                currentPath = iMap2("PATH")
-                currentDescription = iMap2("DESCRIPTION")
+                currentPath = currentSettings("PATH")
+                currentDescription = currentSettings("DESCRIPTION")
             Else
                 ' For a title not yet stored, the fields stay blank, and path and description keep
                 ' the values passed to newProgramKey.
@@ -112,10 +112,9 @@ Public Class frmWebKeys
     End Sub
 
     Private Sub saveKeysForSelectedItem()
-        Dim iMap As AirMouse.HashMap
+        Dim iMap As HashMap
         ' With no current title, nothing is stored.
         If currentTitle <> "" Then
-            iMap = New HashMap
             keySettingsClass.setSettingsForFields()
             iMap = keySettingsClass.getCurrentKeySettings()
             iMap.setValue("TYPE", "WEB")
@@ -129,7 +128,7 @@ Public Class frmWebKeys
         End If
     End Sub
     Private Sub storeSettingForApp(ByVal name As String, ByVal homeKey As String, ByVal searchKey As String, ByVal previousKey As String, ByVal forwardKey As String, ByVal reloadKey As String, ByVal stopKey As String, ByVal plusKey As String, ByVal minusKey As String, ByVal bookmarksKey As String, ByVal browserLocation As String, ByVal path As String, ByVal description As String)
-        Dim iMap As AirMouse.HashMap
+        Dim iMap As HashMap
         iMap = New HashMap
         If name.Length > 0 Then
 
@@ -276,7 +275,6 @@ Public Class frmWebKeys
     End Sub
 
     Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
-        Dim index As Integer
         OpenFileDialog1.FileName = ""
         OpenFileDialog1.Filter = "Executables|*.exe"
         OpenFileDialog1.ShowDialog()
@@ -302,8 +300,7 @@ Public Class frmWebKeys
             ' save the still-shown fields under the new currentTitle before clearAll empties them.
             suppressEvents = True
             programProcessNames.Add(currentTitle)
-            index = cmbPrograms.Items.Add(currentDescription)
-            cmbPrograms.SelectedIndex = index
+            cmbPrograms.SelectedIndex = cmbPrograms.Items.Add(currentDescription)
             suppressEvents = False
             clearAll()
         End If
