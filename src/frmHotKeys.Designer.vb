@@ -1111,7 +1111,7 @@ Partial Class frmHotKeys
         '
         'PictureBox1
         '
-        Me.PictureBox1.Image = Global.AirMouse.My.Resources.Resources.stylustSettings
+        Me.PictureBox1.Image = Global.AirMouse.My.Resources.Resources.stylusSettings
         Me.PictureBox1.Location = New System.Drawing.Point(59, 43)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(47, 218)

@@ -68,9 +68,9 @@ Namespace My.Resources
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
-        Friend ReadOnly Property stylustSettings() As System.Drawing.Bitmap
+        Friend ReadOnly Property stylusSettings() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject("stylustSettings", resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject("stylusSettings", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
